@@ -45,8 +45,8 @@ Public Class Form1
         Settings.username.Text = GetSetting("PopMailNotify", "Settings", "Username", "")
         Settings.password.Text = decrypt(GetSetting("PopMailNotify", "Settings", "Password", ""))
         Settings.server.Text = GetSetting("PopMailNotify", "Settings", "Server", "")
-        Settings.port.Text = GetSetting("PopMailNotify", "Settings", "Port", "110")
         Settings.use_ssl.Checked = CBool(GetSetting("PopMailNotify", "Settings", "UseSSL", "false"))
+        Settings.port.Text = GetSetting("PopMailNotify", "Settings", "Port", "110")
         Settings.interval.Value = CInt(GetSetting("PopMailNotify", "Settings", "Interval", "5"))
         Settings.duration.Value = CInt(GetSetting("PopMailNotify", "Settings", "Duration", "10"))
         Settings.show_popup.Checked = CBool(GetSetting("PopMailNotify", "Settings", "ShopPopup", "false"))
@@ -68,6 +68,7 @@ Public Class Form1
         'kick-off start up
         If Len(Settings.username.Text) > 0 And Len(Settings.password.Text) > 0 And Len(Settings.server.Text) > 0 Then
             checkEmail()
+            Timer1.Interval = Settings.interval.Value * 1000 * 60
             Timer1.Start()
         Else 'show setting page
             Settings.Show()
@@ -171,11 +172,11 @@ Public Class Form1
                 ' Issue Unread Count.
                 out.WriteLine("STAT ")
                 out.Flush()
+                s = read.ReadLine()
             Else
                 showError("There was an error Logging Into your mailbox.")
             End If
             'get currently unread emails
-            s = read.ReadLine()
             If Not CheckError(s) Then
                 ' Issue Unread Count.
                 out.WriteLine("UIDL ")
@@ -260,7 +261,7 @@ Public Class Form1
             If nbUnreadEmails > 0 Then
                 NotifyIcon1.Icon = unreadIcon
                 NotifyIcon1.Text = "You have " & Str(nbUnreadEmails) & " unread Emails."
-            Else
+            ElseIf NotifyIcon1.Icon Is normalIcon Then 'an error keeps its message as tooltip
                 NotifyIcon1.Text = originalTooltip
             End If
 
@@ -389,7 +390,7 @@ Public Class Form1
     Private Sub ExitToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ExitToolStripMenuItem.Click
         NotifyIcon1.Visible = False
         NotifyIcon1.Dispose()
-        Application.Exit() 'statement exit the whole program
+        Application.ExitThread() 'ends Main's message loop: Exit would be cancelled by the forms' Closing
     End Sub
 
     Private Sub SettingsToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles SettingsToolStripMenuItem.Click

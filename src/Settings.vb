@@ -8,10 +8,9 @@ Public Class Settings
         username.Text = GetSetting("PopMailNotify", "Settings", "Username", "")
         password.Text = Form1.decrypt(GetSetting("PopMailNotify", "Settings", "Password", ""))
         server.Text = GetSetting("PopMailNotify", "Settings", "Server", "")
-        port.Text = GetSetting("PopMailNotify", "Settings", "Port", "110")
-        ' This runs after the port line, so a stored true fires the SSL handler and replaces the
-        ' loaded port with 995.
+        ' UseSSL comes first: a stored true fires the SSL handler, and the stored port then replaces its 995.
         use_ssl.Checked = GetSetting("PopMailNotify", "Settings", "UseSSL", "false")
+        port.Text = GetSetting("PopMailNotify", "Settings", "Port", "110")
         ' TrackBar rejects values outside Minimum..Maximum, so a stored number beyond the slider
         ' range fails here.
         interval.Value = GetSetting("PopMailNotify", "Settings", "Interval", "5")
