@@ -19,8 +19,9 @@ Friend Module Program
         Catch ex As ArgumentException
         End Try
         For i As Integer = 0 To settings.Length - 1 Step 2
-            If settings(i) = "Password" Then settings(i + 1) = Forms.Form1.encrypt(settings(i + 1))
-            SaveSetting("PopMailNotify", "Settings", settings(i), settings(i + 1))
+            Dim value As String = settings(i + 1)
+            If settings(i) = "Password" Then value = Forms.Form1.encrypt(value)
+            SaveSetting("PopMailNotify", "Settings", settings(i), value)
         Next
     End Sub
 
