@@ -14,7 +14,7 @@ cleanup() {
 trap cleanup EXIT
 
 Xvfb :77 -nolisten tcp >/dev/null 2>&1 &
-export DISPLAY=:77 MONO_REGISTRY_PATH=$dir/registry XDG_CONFIG_HOME=$dir/config
+export DISPLAY=:77 XDG_CONFIG_HOME=$dir/config
 
 # The two messages in each mailbox: one Subject B-encoded, one Q-encoded.
 messages=('From: Alice <alice@localhost>
@@ -80,4 +80,4 @@ printf 'apop-database-file %s;\nserver 127.0.0.1:11111 { };\n' "$dir/apop.db" > 
 pop3d --daemon --foreground --config-file="$dir/pop3d.conf" >/dev/null 2>&1 &
 
 sleep 2
-dotnet test tests/MailNotify.Tests --no-build
+HOME=$dir dotnet test tests/MailNotify.Tests --no-build  # Mono keeps the settings in $HOME/.mono/registry
