@@ -432,7 +432,8 @@ Public Class Form1
                 tmpStringEncoding = strCharacterSet
 
                 Dim objReg As Regex = New Regex("(\=([a-zA-Z0-9][a-zA-Z0-9]))", RegexOptions.IgnoreCase)
-                DecodeString = objReg.Replace(strEncodedSubject, New MatchEvaluator(AddressOf hexDecodeEvaluator))
+                DecodeString = System.Text.Encoding.GetEncoding(strCharacterSet).GetString( _
+                    System.Text.Encoding.GetEncoding(28591).GetBytes(objReg.Replace(strEncodedSubject, New MatchEvaluator(AddressOf hexDecodeEvaluator))))
             Else
                 DecodeString = "Invalid Encoding: " & StringToDecode
             End If
@@ -445,10 +446,8 @@ Public Class Form1
         Dim strReturn As String
         Dim bytes() As Byte = {System.Convert.ToByte(intAscii)}
 
-        ' Convert the byte into the correct encoding.
-        strReturn = System.Text.Encoding.UTF8.GetString( _
-            System.Text.Encoding.Convert(System.Text.Encoding.GetEncoding(tmpStringEncoding), _
-            System.Text.Encoding.UTF8, bytes))
+        ' Keep the byte as one character: DecodeString turns all the bytes into text of their character set.
+        strReturn = System.Text.Encoding.GetEncoding(28591).GetString(bytes)
 
         Return strReturn
 

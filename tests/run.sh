@@ -16,12 +16,12 @@ trap cleanup EXIT
 Xvfb :77 -nolisten tcp >/dev/null 2>&1 &
 export DISPLAY=:77 XDG_CONFIG_HOME=$dir/config
 
-# The two messages in each mailbox: one Subject B-encoded, one Q-encoded.
+# The two messages in each mailbox: one Subject B-encoded in ISO-8859-1, one Q-encoded in UTF-8.
 messages=('From: Alice <alice@localhost>
-Subject: =?UTF-8?B?R3LDvMOfZSBhdXMgS8O2bG4=?=
+Subject: =?ISO-8859-1?B?R3L832UgYXVzIEv2bG4=?=
 
 Hello.' 'From: Bob <bob@localhost>
-Subject: =?ISO-8859-1?Q?Caf=E9_au_lait?=
+Subject: =?UTF-8?Q?Caf=C3=A9_au_lait?=
 
 Bye.')
 mkdir -p "$dir/mail/alice/new" "$dir/mail/alice/cur" "$dir/mail/alice/tmp"
