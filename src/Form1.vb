@@ -23,8 +23,6 @@ Public Class Form1
     Private unreadIcon As Icon
     Private errorIcon As Icon
     Private originalTooltip As String
-    'encoding variable
-    Private tmpStringEncoding As String
 
     'encryption key
     Private passPhrase As String = "YOUR_PASSPHRASE"  ' can be any string
@@ -429,8 +427,6 @@ Public Class Form1
                 strEncodedSubject = strEncodedSubject.Replace("_", " ")
 
                 ' Change all Hex values to characters.
-                tmpStringEncoding = strCharacterSet
-
                 Dim objReg As Regex = New Regex("(\=([a-zA-Z0-9][a-zA-Z0-9]))", RegexOptions.IgnoreCase)
                 DecodeString = System.Text.Encoding.GetEncoding(strCharacterSet).GetString( _
                     System.Text.Encoding.GetEncoding(28591).GetBytes(objReg.Replace(strEncodedSubject, New MatchEvaluator(AddressOf hexDecodeEvaluator))))
