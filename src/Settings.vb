@@ -1,6 +1,6 @@
 Public Class Settings
 
-    Private Sub Form3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Settings_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Me.Left = GetSetting("PopMailNotify", "Form Location", "Left", "0")
         Me.Top = GetSetting("PopMailNotify", "Form Location", "Top", "0")
@@ -21,7 +21,7 @@ Public Class Settings
 
     End Sub
 
-    Private Sub Form1_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+    Private Sub Settings_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         Me.Hide()
         ' Cancelling keeps the form alive so it can be shown again.
         e.Cancel = True
