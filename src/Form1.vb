@@ -125,7 +125,6 @@ Public Class Form1
             End If
 
             s = read.ReadLine()
-            Dim response As String
             Dim nbUnreadEmails As Integer
             Dim newlyArrivedEmailsIndex As New ArrayList
             Dim nbNewlyArrivedEmails As Integer
@@ -402,7 +401,6 @@ Public Class Form1
     Public Function DecodeString(ByVal StringToDecode As String) As String
 
 
-        DecodeString = ""
         DecodeString = StringToDecode
         StringToDecode = LTrim(RTrim(StringToDecode))
         Dim matchResults As Match = Regex.Match(StringToDecode, "^=\?([^\?]+)\?([^\?]+)\?(.*)\?=$")
@@ -439,13 +437,10 @@ Public Class Form1
     Private Function hexDecodeEvaluator(ByVal match As Match) As String
         Dim strCode As String = match.Groups(2).Value
         Dim intAscii As Int32 = System.Convert.ToInt32(strCode, 16)
-        Dim strReturn As String
         Dim bytes() As Byte = {System.Convert.ToByte(intAscii)}
 
         ' Keep the byte as one character: DecodeString turns all the bytes into text of their character set.
-        strReturn = System.Text.Encoding.GetEncoding(28591).GetString(bytes)
-
-        Return strReturn
+        Return System.Text.Encoding.GetEncoding(28591).GetString(bytes)
 
     End Function
 
@@ -463,8 +458,7 @@ Public Class Form1
 
     Private Sub showNewEmailsPopupWindow()
         Dim nbUnreadEmails As Integer = 0
-        Dim DictionaryKeys As ICollection = dictionary.Keys
-        For Each key As String In DictionaryKeys
+        For Each key As String In dictionary.Keys
             If dictionary(key) = True Then
                 nbUnreadEmails = nbUnreadEmails + 1
             End If
