@@ -131,10 +131,10 @@ Public Class Form1
 
             If Not CheckError(s) And Regex.IsMatch(s, "<\d+\.\d+@[^>]+>") Then
                 Dim match As Match = Regex.Match(s, "<\d+\.\d+@[^>]+>")
-                Dim AliasH As String = match.Value
-                Dim h As String = getMd5Hash(AliasH & Settings.password.Text)
+                Dim timestamp As String = match.Value
+                Dim digest As String = getMd5Hash(timestamp & Settings.password.Text)
                 ' Send APOP Request.
-                out.WriteLine(String.Format("APOP {0} {1}", Settings.username.Text, h))
+                out.WriteLine(String.Format("APOP {0} {1}", Settings.username.Text, digest))
                 out.Flush()
                 s = read.ReadLine()
                 If CheckError(s) Then
